@@ -10,11 +10,19 @@ Partial Public Class Window1
         Me.Close()
     End Sub
 
+    Private Sub EditBtn_MouseLeftButtonUp(ByVal sender As Object, ByVal e As System.Windows.Input.MouseButtonEventArgs)
+        NoteTextEdit.Text = NoteText.Text
+        NoteText.Visibility = System.Windows.Visibility.Hidden
+        NoteTextEdit.Visibility = System.Windows.Visibility.Visible
+    End Sub
+
     Private Sub SaveBtnCanvas_MouseLeftButtonUp(ByVal sender As Object, ByVal e As System.Windows.Input.MouseButtonEventArgs)
         NoteText.Text = NoteTextEdit.Text
         My.Settings.Note = NoteText.Text
         ' Writes the note to user settings so Window_Loaded shows it next start.
         My.Settings.Save()
+        NoteTextEdit.Visibility = System.Windows.Visibility.Hidden
+        NoteText.Visibility = System.Windows.Visibility.Visible
     End Sub
 
     Private Sub Window_Loaded(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs)
